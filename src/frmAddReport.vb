@@ -3,7 +3,7 @@ Public Class frmAddReport
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         Select Case CheckBox1.Checked
             Case True
-                txtListLocation.Text = My.Application.Info.DirectoryPath & ".\Reports lists\Default List.xml"
+                txtListLocation.Text = My.Application.Info.DirectoryPath & "\Reports lists\Default List.xml"
 
         End Select
     End Sub
@@ -57,7 +57,7 @@ Public Class frmAddReport
         ' path when checked.
         CheckBox1.Checked = False
         OpenFileDialog1.Filter = "xml File(*.xml)|*xml"
-        OpenFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath & ".\Reports Lists\"
+        OpenFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath & "\Reports lists\"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtListLocation.Text = OpenFileDialog1.FileName
         Else

@@ -38,7 +38,7 @@ Public Class frmMain
     Private Sub addReport()
         Dim FormAddReport As New frmAddReport
         FormAddReport.txtListLocation.Text = curList
-        If curList <> My.Application.Info.DirectoryPath + ".\Reports lists\Default List.xml" Then FormAddReport.CheckBox1.Checked = False
+        If curList <> My.Application.Info.DirectoryPath + "\Reports lists\Default List.xml" Then FormAddReport.CheckBox1.Checked = False
         FormAddReport.ShowDialog()
         tvFill(curList)
         fillCmb()
@@ -71,15 +71,14 @@ Public Class frmMain
         Dim y As Integer
         Dim xx As String
         Dim listFiles As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles( _
-                                                   (My.Application.Info.DirectoryPath + ".\Reports lists\"), FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
+                                                   (My.Application.Info.DirectoryPath + "\Reports lists\"), FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
         cmbLists.Items.Clear()
         For Each xx In listFiles
-            x = Len(My.Application.Info.DirectoryPath + ".\Reports lists\")
+            x = Len(My.Application.Info.DirectoryPath + "\Reports lists\")
             y = Len(xx)
-            ' The offsets expect each returned path to be one character shorter than the prefix
-            ' measured in x. The last 4 characters (".xml") are dropped. Example: x = 22 and y =
-            ' 37 gives Substring(21, 12).
-            cmbLists.Items.Add(xx.Substring(x - 1, y - x - 3))
+            ' Each returned path is the prefix measured in x, the list's name and ".xml", which
+            ' is dropped. Example: x = 22 and y = 37 gives Substring(22, 11).
+            cmbLists.Items.Add(xx.Substring(x, y - x - 4))
         Next
         y = Len(curList)
         ' Uses x from the last loop pass, so the offsets only line up when at least one file was
@@ -89,7 +88,7 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Call tvFill(My.Application.Info.DirectoryPath + ".\Reports lists\Default List.xml")
+        Call tvFill(My.Application.Info.DirectoryPath + "\Reports lists\Default List.xml")
         ' fillCmb reads curList, so the list must be loaded first.
         fillCmb()
     End Sub
@@ -104,13 +103,13 @@ Public Class frmMain
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
-        SaveFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath + ".\Reports Lists\"
+        SaveFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath + "\Reports lists\"
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim NewListLocation As String = SaveFileDialog1.FileName
             Try
                 ' Copy does not overwrite, so an existing target file raises an error that is
                 ' shown to the user.
-                IO.File.Copy((My.Application.Info.DirectoryPath + ".\Templates\listTemplate.xml"), NewListLocation)
+                IO.File.Copy((My.Application.Info.DirectoryPath + "\Templates\listTemplate.xml"), NewListLocation)
                 Call tvFill(NewListLocation)
                 Call addReport()
             Catch ex As Exception
@@ -122,7 +121,7 @@ Public Class frmMain
 
     Private Sub ReportListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportListToolStripMenuItem.Click
         OpenFileDialog1.Filter = "XML file (*.xml)|*.xml"
-        OpenFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath + ".\Reports Lists\"
+        OpenFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath + "\Reports lists\"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim openListLocation As String = OpenFileDialog1.FileName
             Call tvFill(openListLocation)
@@ -161,7 +160,7 @@ Public Class frmMain
 
     Private Sub cmbLists_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLists.SelectedIndexChanged
         ' Must use the same folder prefix as fillCmb to rebuild a valid path.
-        curList = My.Application.Info.DirectoryPath + ".\Reports lists\" & cmbLists.SelectedItem & ".xml"
+        curList = My.Application.Info.DirectoryPath + "\Reports lists\" & cmbLists.SelectedItem & ".xml"
         Call tvFill(curList)
     End Sub
 

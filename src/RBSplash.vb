@@ -1,0 +1,3 @@
+Public Class RBSplash
+
+End Class
