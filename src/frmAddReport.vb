@@ -22,8 +22,14 @@ Public Class frmAddReport
         ' With no resolver, loading the list never fetches external DTDs or entities that the file
         ' refers to.
         RepListXML.XmlResolver = Nothing
-        ' Load throws if the list file is missing or is not well-formed XML.
-        RepListXML.Load(ReportList)
+        ' Load throws if the list file is missing or is not well-formed XML; the message is shown
+        ' and the dialog stays open.
+        Try
+            RepListXML.Load(ReportList)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         Dim Report As XmlNode = RepListXML.CreateElement("Report")
         RepListXML.DocumentElement.AppendChild(Report)
 
@@ -38,6 +44,7 @@ Public Class frmAddReport
 
         txtRepDescription.Text = ""
         txtRepLocation.Text = ""
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
 
     End Sub

@@ -57,10 +57,9 @@ Public Class frmMain
             DelRepName = xmlNode.FirstChild.InnerText
             DelRepLocation = xmlNode.LastChild.InnerText
             If nodeText = DelRepName And nodeName = DelRepLocation Then
-                ' Only direct children of the root element can be removed this way. Every entry
-                ' matching both name and location goes, and the file is saved even if none
-                ' matched.
-                xmlDoc.DocumentElement.RemoveChild(xmlNode)
+                ' Each entry is removed from its own parent, at any depth. Every entry matching
+                ' both name and location goes, and the file is saved even if none matched.
+                xmlNode.ParentNode.RemoveChild(xmlNode)
             End If
         Next
         xmlDoc.Save(curList)
@@ -80,11 +79,11 @@ Public Class frmMain
             ' is dropped. Example: x = 22 and y = 37 gives Substring(22, 11).
             cmbLists.Items.Add(xx.Substring(x, y - x - 4))
         Next
-        y = Len(curList)
-        ' Uses x from the last loop pass, so the offsets only line up when at least one file was
-        ' found. Setting SelectedItem to an item in the list raises SelectedIndexChanged, which
-        ' reloads the tree.
-        cmbLists.SelectedItem = curList.Substring(x, y - x - 4)
+        xx = IO.Path.GetFileNameWithoutExtension(curList)
+        ' The current list is selected by its file name only when it lies in the lists folder.
+        ' Setting SelectedItem to an item in the list raises SelectedIndexChanged, which reloads
+        ' the tree.
+        If IO.Path.GetFullPath(My.Application.Info.DirectoryPath + "\Reports lists\" & xx & ".xml") = IO.Path.GetFullPath(curList) Then cmbLists.SelectedItem = xx
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -149,8 +148,11 @@ Public Class frmMain
             frmMod.txtRepDescription.Text = tvReports.SelectedNode.Text
             frmMod.txtRepLocation.Text = tvReports.SelectedNode.Name
             frmMod.btnAddReport.Text = "Modify"
+            ' The entry is taken out before the dialog adds the new one; a dialog closed without
+            ' Modify puts the list file back as it was.
+            Dim oldList As Byte() = IO.File.ReadAllBytes(curList)
             Call delReport(frmMod.txtRepDescription.Text, frmMod.txtRepLocation.Text)
-            frmMod.ShowDialog()
+            If frmMod.ShowDialog() <> Windows.Forms.DialogResult.OK Then IO.File.WriteAllBytes(curList, oldList)
             Call tvFill(frmMod.txtListLocation.Text)
         Catch ex As Exception
             MessageBox.Show("Choose Report ")

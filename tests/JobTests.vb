@@ -67,6 +67,12 @@ Public Class JobTests
         Drive(Sub() main.ReportListToolStripMenuItem.PerformClick(), Sub(dialog) dialog.Close())
         Assert.Equal(secondList, main.curList)
         Assert.Equal({"Stock"}, NodeTexts(main))
+        Dim outside As String = Path.Combine(Path.GetTempPath(), "Second.xml")
+        File.Copy(secondList, outside, True)
+        Drive(Sub() main.ReportListToolStripMenuItem.PerformClick(), ChooseFile(outside))
+        Drive(Sub() main.ToolStripMenuItem1.PerformClick(), Sub(dialog) AddReport(dialog, "Profit", report))
+        Assert.Equal({"Stock", "Profit"}, NodeTexts(main))
+        File.Delete(outside)
     End Sub
 
     <Fact()> Public Sub AddReportAppendsToTheDefaultListOrAsksForAList()
@@ -80,11 +86,17 @@ Public Class JobTests
             End Sub,
             Sub(dialog)
                 Dim addDialog As frmAddReport = dialog
+                addDialog.txtListLocation.Text = Path.Combine(ListsFolder, "Missing.xml")
+                addDialog.btnAddReport.PerformClick()
+            End Sub,
+            Sub(dialog)
+                Dim addDialog As frmAddReport = dialog
                 addDialog.CheckBox1.Checked = False
                 addDialog.CheckBox1.Checked = True
                 AddReport(dialog, "Profit", report)
             End Sub)
-        Assert.Equal({"Select a list to the Report to"}, messages)
+        Assert.Equal("Select a list to the Report to", messages(0))
+        Assert.Contains("Missing.xml", messages(1))
         Assert.Equal({"Sales|" & report, "Costs|" & otherReport, "Profit|" & report}, ReadList(defaultList))
         Assert.Equal({"Sales", "Costs", "Profit"}, NodeTexts(main))
     End Sub
@@ -102,6 +114,9 @@ Public Class JobTests
 
     <Fact()> Public Sub ModifyReplacesTheSelectedEntryOrAsksForOne()
         Assert.Equal({"Choose Report "}, Drive(Sub() main.ModifySelectedReportToolStripMenuItem1.PerformClick()))
+        main.tvReports.SelectedNode = main.tvReports.Nodes(0)
+        Drive(Sub() main.ModifySelectedReportToolStripMenuItem.PerformClick(), Sub(dialog) dialog.Close())
+        Assert.Equal({"Sales|" & report, "Costs|" & otherReport}, ReadList(defaultList))
         main.tvReports.SelectedNode = main.tvReports.Nodes(0)
         Dim messages As List(Of String) = Drive(Sub() main.ModifySelectedReportToolStripMenuItem.PerformClick(),
             Sub(dialog)
