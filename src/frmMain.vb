@@ -66,24 +66,24 @@ Public Class frmMain
     End Sub
 
     Private Sub fillCmb()
-        Dim x As Integer
-        Dim y As Integer
-        Dim xx As String
+        Dim prefixLength As Integer
+        Dim pathLength As Integer
+        Dim listFile As String
         Dim listFiles As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles( _
                                                    (My.Application.Info.DirectoryPath + "\Reports lists\"), FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
         cmbLists.Items.Clear()
-        For Each xx In listFiles
-            x = Len(My.Application.Info.DirectoryPath + "\Reports lists\")
-            y = Len(xx)
-            ' Each returned path is the prefix measured in x, the list's name and ".xml", which
-            ' is dropped. Example: x = 22 and y = 37 gives Substring(22, 11).
-            cmbLists.Items.Add(xx.Substring(x, y - x - 4))
+        For Each listFile In listFiles
+            prefixLength = Len(My.Application.Info.DirectoryPath + "\Reports lists\")
+            pathLength = Len(listFile)
+            ' Each returned path is the folder prefix, the list's name and ".xml", which is
+            ' dropped. Example: prefixLength = 22 and pathLength = 37 gives Substring(22, 11).
+            cmbLists.Items.Add(listFile.Substring(prefixLength, pathLength - prefixLength - 4))
         Next
-        xx = IO.Path.GetFileNameWithoutExtension(curList)
+        Dim listName As String = IO.Path.GetFileNameWithoutExtension(curList)
         ' The current list is selected by its file name only when it lies in the lists folder.
         ' Setting SelectedItem to an item in the list raises SelectedIndexChanged, which reloads
         ' the tree.
-        If IO.Path.GetFullPath(My.Application.Info.DirectoryPath + "\Reports lists\" & xx & ".xml") = IO.Path.GetFullPath(curList) Then cmbLists.SelectedItem = xx
+        If IO.Path.GetFullPath(My.Application.Info.DirectoryPath + "\Reports lists\" & listName & ".xml") = IO.Path.GetFullPath(curList) Then cmbLists.SelectedItem = listName
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
