@@ -122,8 +122,7 @@ Public Class frmMain
         OpenFileDialog1.Filter = "XML file (*.xml)|*.xml"
         OpenFileDialog1.InitialDirectory = My.Application.Info.DirectoryPath + "\Reports lists\"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim openListLocation As String = OpenFileDialog1.FileName
-            Call tvFill(openListLocation)
+            Call tvFill(OpenFileDialog1.FileName)
         End If
         ' After OK, tvFill has already set curList to the chosen file. After Cancel this reloads
         ' the current list.
